@@ -32,8 +32,8 @@ Public Class JobTests
         CType(Form.Controls("goButton"), Button).PerformClick()
     End Sub
 
-    Private Function Menu(main As Integer, item As Integer) As ToolStripItem
-        Return CType(Form.MainMenuStrip.Items(main), ToolStripMenuItem).DropDownItems(item)
+    Private Shared Function Menu(window As Form, main As Integer, item As Integer) As ToolStripItem
+        Return CType(window.MainMenuStrip.Items(main), ToolStripMenuItem).DropDownItems(item)
     End Function
 
     Private Shared Sub AllControls(parent As Control, found As List(Of Control))
@@ -117,15 +117,15 @@ Public Class JobTests
     End Sub
 
     <Fact> Public Sub ExitClosesTheWindowAndEndsTheProgram()
-        Assert.False(RunProgram(Sub(window) CType(window.MainMenuStrip.Items(0), ToolStripMenuItem).DropDownItems(1).PerformClick()))
+        Assert.False(RunProgram(Sub(window) Menu(window, 0, 1).PerformClick()))
     End Sub
 
     <Fact> Public Sub GenerateWritesEachBallsLinesAndTheFixedLineOnce()
         Assert.Empty(Answer(Sub() Generate("3", "4", "8", "10 12")))
-        Dim output = Lines()
-        Assert.Equal(7, output.Length)
+        Dim fields = Lines().Select(Function(line) line.Split({",   "}, StringSplitOptions.None)).ToArray()
+        Assert.Equal(7, fields.Length)
         For row = 0 To 6
-            Dim f = output(row).Split({",   "}, StringSplitOptions.None)
+            Dim f = fields(row)
             Assert.Equal(If(row < 3, "10", "12"), f(0))
             Assert.InRange(CInt(f(1)), 4, 7)
             For Each coordinate In {f(2), f(3), f(4)}
@@ -133,7 +133,7 @@ Public Class JobTests
             Next
             Assert.Equal({"5", "-1", "1", "-1", "-1", "2", "0"}, f.Skip(5))
         Next
-        Assert.Equal("-0.305198913377564,   0.432298845232845,   -0.80619885960912", String.Join(",   ", output(4).Split({",   "}, StringSplitOptions.None), 2, 3))
+        Assert.Equal("-0.305198913377564,   0.432298845232845,   -0.80619885960912", String.Join(",   ", fields(4), 2, 3))
 
         Generate("3", "4", "8", "10 12")
         Assert.Equal(6, Lines().Length)
@@ -168,7 +168,7 @@ Public Class JobTests
         Dim path = IO.Path.GetTempFileName()
         File.WriteAllText(path, New String("x"c, 5000))
         Generate("2", "4", "8", "10")
-        Dim seen = Answer(Sub() Menu(0, 0).PerformClick(), path)
+        Dim seen = Answer(Sub() Menu(Form, 0, 0).PerformClick(), path)
         Assert.Equal({"Text Files (*.txt)", "spots.txt"}, seen(0).Split("|"c).Take(2))
         Assert.Equal(Box("outCodeBox").Text, File.ReadAllText(path))
         File.Delete(path)
@@ -179,16 +179,16 @@ Public Class JobTests
         Dim path = IO.Path.GetFullPath("spots.txt")
         File.Delete(path)
         Generate("2", "4", "8", "10")
-        Assert.Single(Answer(Sub() Menu(0, 0).PerformClick(), path, save:=False))
+        Assert.Single(Answer(Sub() Menu(Form, 0, 0).PerformClick(), path, save:=False))
         Assert.False(File.Exists(path))
     End Sub
 
     <Fact> Public Sub ContactInfoShowsTheContactMessage()
-        Assert.StartsWith("You can reach me at -", Assert.Single(Answer(Sub() Menu(1, 0).PerformClick())))
+        Assert.StartsWith("You can reach me at -", Assert.Single(Answer(Sub() Menu(Form, 1, 0).PerformClick())))
     End Sub
 
     <Fact> Public Sub CreditsShowsTheCreditsMessage()
-        Assert.StartsWith("My thanks go out to:", Assert.Single(Answer(Sub() Menu(1, 1).PerformClick())))
+        Assert.StartsWith("My thanks go out to:", Assert.Single(Answer(Sub() Menu(Form, 1, 1).PerformClick())))
     End Sub
 
 End Class
