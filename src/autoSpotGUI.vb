@@ -15,6 +15,7 @@ Public Class autoSpotGUI
         Try
             'If user inputs correct values then proceeds with code as if it was not in "Try" brackets
             n = 0
+            rofl = False
 
             'Clearing box to allow new code to be generated
             outCodeBox.Text = ""
@@ -25,24 +26,22 @@ Public Class autoSpotGUI
             fuzz = fuzzBox.Text
             maxSize = maxSizeBox.Text
             minSize = minSizeBox.Text
-            ' Each conversion that fails stops the remaining reads, and those fields keep the
-            ' values from the previous click. Generation below still runs with them after the
-            ' message.
+            ' Each conversion that fails stops the remaining reads, and after the message
+            ' nothing is generated.
             totNum = totNumBox.Text
             tempBall = ballNumsBox.Text
             ' Only single spaces separate entries. Line breaks typed in the multiline box stay
             ' inside an entry.
             bList = tempBall.Split(" "c)
 
-        Catch ex As System.InvalidCastException
-            'Error will appear if characters are entered in numerals-only textboxes
+        Catch ex As System.Exception When TypeOf ex Is System.InvalidCastException Or TypeOf ex Is System.OverflowException
+            'Error will appear if characters, or a number too large, are entered in numerals-only textboxes
             MessageBox.Show("Please make sure you have entered numbers," + Chr(13) + Chr(10) + "and have not included letters or spaces.")
+            Exit Sub
         End Try
 
 
-        ' bList stays Nothing until a read reaches the Split. In that case bList.Length throws
-        ' NullReferenceException and generation ends with no message. The loop runs to
-        ' bList.Length inclusive, so its last pass reads past the list and the
+        ' The loop runs to bList.Length inclusive, so its last pass reads past the list and the
         ' IndexOutOfRangeException is ignored.
         Try
             'This code runs through the whole ballNumsBox and writes code to the outCodeBox
@@ -50,9 +49,9 @@ Public Class autoSpotGUI
             'There is a "For n" loop nested in the "For i" loop
             For i = 0 To bList.Length Step 1
 
-                ' baseBall is an Integer, so a non-numeric entry in bList throws
-                ' InvalidCastException, and that handler skips the entry by advancing n. Two
-                ' spaces in a row produce an empty entry, which is skipped the same way.
+                ' baseBall is an Integer, so a non-numeric or too large entry in bList throws
+                ' InvalidCastException or OverflowException, and that handler skips the entry by
+                ' advancing n. Two spaces in a row produce an empty entry, which is skipped the same way.
                 Try
 
                     'This code repeats the total number of times each paintball is to be produced
@@ -84,7 +83,7 @@ Public Class autoSpotGUI
                         zCoord = (2 * (random.NextDouble()) - 1)
 
                         'Writes to the textbox code for each individual paintball until the total number of paintballs are complete.
-                        outCodeBox.AppendText(baseBall & ",   " & fSize & ",   " & xCoord & ",   " & yCoord & ",   " & zCoord & ",   " & colorBall & ",   -1,   " & fuzz & ",   -1,   -1,   " & texture & ",   0" & Chr(13) & Chr(10))
+                        outCodeBox.AppendText(baseBall & ",   " & fSize & ",   " & xCoord.ToString(Globalization.CultureInfo.InvariantCulture) & ",   " & yCoord.ToString(Globalization.CultureInfo.InvariantCulture) & ",   " & zCoord.ToString(Globalization.CultureInfo.InvariantCulture) & ",   " & colorBall & ",   -1,   " & fuzz & ",   -1,   -1,   " & texture & ",   0" & Chr(13) & Chr(10))
 
                         'Uses fixed coordinates to center the additional (flattened) paintballs
                         If (n > 0 And rofl = False) Then
@@ -105,9 +104,9 @@ Public Class autoSpotGUI
                             zCoord = -0.80619885960912
 
                             'Writes to the textbox code for each individual paintball until the total number of paintballs are complete.
-                            outCodeBox.AppendText(baseBall & ",   " & fSize & ",   " & xCoord & ",   " & yCoord & ",   " & zCoord & ",   " & colorBall & ",   -1,   " & fuzz & ",   -1,   -1,   " & texture & ",   0" & Chr(13) & Chr(10))
-                            ' rofl is never set back to False, so the block above writes its line
-                            ' at most once while the form is open, across all clicks.
+                            outCodeBox.AppendText(baseBall & ",   " & fSize & ",   " & xCoord.ToString(Globalization.CultureInfo.InvariantCulture) & ",   " & yCoord.ToString(Globalization.CultureInfo.InvariantCulture) & ",   " & zCoord.ToString(Globalization.CultureInfo.InvariantCulture) & ",   " & colorBall & ",   -1,   " & fuzz & ",   -1,   -1,   " & texture & ",   0" & Chr(13) & Chr(10))
+                            ' rofl is set back to False at each click, so the block above writes its
+                            ' line at most once per click.
                             rofl = True
                         End If
 
@@ -127,7 +126,7 @@ Public Class autoSpotGUI
                             zCoord = -0.80619885960912
 
                             'Writes to the textbox code for each individual paintball until the total number of paintballs are complete.
-                            outCodeBox.AppendText(baseBall & ",   " & fSize & ",   " & xCoord & ",   " & yCoord & ",   " & zCoord & ",   " & colorBall & ",   -1,   " & fuzz & ",   -1,   -1,   " & texture & ",   0" & Chr(13) & Chr(10))
+                            outCodeBox.AppendText(baseBall & ",   " & fSize & ",   " & xCoord.ToString(Globalization.CultureInfo.InvariantCulture) & ",   " & yCoord.ToString(Globalization.CultureInfo.InvariantCulture) & ",   " & zCoord.ToString(Globalization.CultureInfo.InvariantCulture) & ",   " & colorBall & ",   -1,   " & fuzz & ",   -1,   -1,   " & texture & ",   0" & Chr(13) & Chr(10))
                             rofl = True
                         End If
 
@@ -139,11 +138,12 @@ Public Class autoSpotGUI
                     n = n + 1
                 Catch ex As System.IndexOutOfRangeException
                     'Nothing
-                Catch ex As System.InvalidCastException
+                Catch ex As System.Exception When TypeOf ex Is System.InvalidCastException Or TypeOf ex Is System.OverflowException
                     n = n + 1
                 Catch ex As System.ArgumentException
                     'Error will appear if the minimum size is larger than the maximum size
                     MessageBox.Show("Please make sure the minimum paintball size is" + Chr(13) + Chr(10) + "smaller than the maximum size.")
+                    Exit Sub
                 End Try
 
             Next

@@ -120,7 +120,7 @@ Public Class JobTests
         Assert.False(RunProgram(Sub(window) Menu(window, 0, 1).PerformClick()))
     End Sub
 
-    <Fact> Public Sub GenerateWritesEachBallsLinesAndTheFixedLineOnce()
+    <Fact> Public Sub GenerateWritesEachBallsLinesAndTheFixedLineOncePerClick()
         Assert.Empty(Answer(Sub() Generate("3", "4", "8", "10 12")))
         Dim fields = Lines().Select(Function(line) line.Split({",   "}, StringSplitOptions.None)).ToArray()
         Assert.Equal(7, fields.Length)
@@ -136,10 +136,12 @@ Public Class JobTests
         Assert.Equal("-0.305198913377564,   0.432298845232845,   -0.80619885960912", String.Join(",   ", fields(4), 2, 3))
 
         Generate("3", "4", "8", "10 12")
-        Assert.Equal(6, Lines().Length)
+        Assert.Equal(7, Lines().Length)
     End Sub
 
     <Fact> Public Sub LettersInANumberFieldShowTheMessageAndWriteNoLines()
+        ' A click before leaves values that a failed read must not reuse.
+        Generate("2", "4", "8", "10")
         Dim seen = Answer(Sub() Generate("three", "4", "8", "10"))
         Assert.StartsWith("Please make sure you have entered numbers", Assert.Single(seen))
         Assert.Empty(Lines())
