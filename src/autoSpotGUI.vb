@@ -9,13 +9,13 @@ Public Class autoSpotGUI
     Dim baseBall, n, fSize As Integer
     Dim random As New Random()
     Dim xCoord, yCoord, zCoord As Double
-    Dim rofl As Boolean
+    Dim fixedLineWritten As Boolean
 
     Private Sub goButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles goButton.Click
         Try
             'If user inputs correct values then proceeds with code as if it was not in "Try" brackets
             n = 0
-            rofl = False
+            fixedLineWritten = False
 
             'Clearing box to allow new code to be generated
             outCodeBox.Text = ""
@@ -86,8 +86,8 @@ Public Class autoSpotGUI
                         outCodeBox.AppendText(baseBall & ",   " & fSize & ",   " & xCoord.ToString(Globalization.CultureInfo.InvariantCulture) & ",   " & yCoord.ToString(Globalization.CultureInfo.InvariantCulture) & ",   " & zCoord.ToString(Globalization.CultureInfo.InvariantCulture) & ",   " & colorBall & ",   -1,   " & fuzz & ",   -1,   -1,   " & texture & ",   0" & Chr(13) & Chr(10))
 
                         'Uses fixed coordinates to center the additional (flattened) paintballs
-                        If (n > 0 And rofl = False) Then
-                            ' This extra fixed-position line needs n > 0 and rofl False, so it can
+                        If (n > 0 And fixedLineWritten = False) Then
+                            ' This extra fixed-position line needs n > 0 and fixedLineWritten False, so it can
                             ' only be written from the second ball onward.
                             If (minSize <> maxSize) Then
                                 fSize = random.Next(minSize, maxSize)
@@ -105,9 +105,9 @@ Public Class autoSpotGUI
 
                             'Writes to the textbox code for each individual paintball until the total number of paintballs are complete.
                             outCodeBox.AppendText(baseBall & ",   " & fSize & ",   " & xCoord.ToString(Globalization.CultureInfo.InvariantCulture) & ",   " & yCoord.ToString(Globalization.CultureInfo.InvariantCulture) & ",   " & zCoord.ToString(Globalization.CultureInfo.InvariantCulture) & ",   " & colorBall & ",   -1,   " & fuzz & ",   -1,   -1,   " & texture & ",   0" & Chr(13) & Chr(10))
-                            ' rofl is set back to False at each click, so the block above writes its
+                            ' fixedLineWritten is set back to False at each click, so the block above writes its
                             ' line at most once per click.
-                            rofl = True
+                            fixedLineWritten = True
                         End If
 
                         If bList.Length = 1 And n > 4 Then
@@ -127,7 +127,7 @@ Public Class autoSpotGUI
 
                             'Writes to the textbox code for each individual paintball until the total number of paintballs are complete.
                             outCodeBox.AppendText(baseBall & ",   " & fSize & ",   " & xCoord.ToString(Globalization.CultureInfo.InvariantCulture) & ",   " & yCoord.ToString(Globalization.CultureInfo.InvariantCulture) & ",   " & zCoord.ToString(Globalization.CultureInfo.InvariantCulture) & ",   " & colorBall & ",   -1,   " & fuzz & ",   -1,   -1,   " & texture & ",   0" & Chr(13) & Chr(10))
-                            rofl = True
+                            fixedLineWritten = True
                         End If
 
 
