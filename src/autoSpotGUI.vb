@@ -3,7 +3,6 @@ Imports System.IO
 Public Class autoSpotGUI
 
     Dim totNum, minSize, maxSize, fuzz, texture As Integer
-    Dim tempBall As String
     Dim colorBall As Integer
     Dim bList() As String
     Dim baseBall, n, fSize As Integer
@@ -29,10 +28,9 @@ Public Class autoSpotGUI
             ' Each conversion that fails stops the remaining reads, and after the message
             ' nothing is generated.
             totNum = totNumBox.Text
-            tempBall = ballNumsBox.Text
             ' Only single spaces separate entries. Line breaks typed in the multiline box stay
             ' inside an entry.
-            bList = tempBall.Split(" "c)
+            bList = ballNumsBox.Text.Split(" "c)
 
         Catch ex As System.Exception When TypeOf ex Is System.InvalidCastException Or TypeOf ex Is System.OverflowException
             'Error will appear if characters, or a number too large, are entered in numerals-only textboxes
