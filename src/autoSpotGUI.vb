@@ -85,8 +85,8 @@ Public Class autoSpotGUI
 
                         'Uses fixed coordinates to center the additional (flattened) paintballs
                         If (n > 0 And fixedLineWritten = False) Then
-                            ' This extra fixed-position line needs n > 0 and fixedLineWritten False, so it can
-                            ' only be written from the second ball onward.
+                            ' This extra fixed-position line needs n > 0 and fixedLineWritten False, so it
+                            ' can only be written from the second ball onward.
                             If (minSize <> maxSize) Then
                                 fSize = random.Next(minSize, maxSize)
                             End If
@@ -103,8 +103,8 @@ Public Class autoSpotGUI
 
                             'Writes to the textbox code for each individual paintball until the total number of paintballs are complete.
                             outCodeBox.AppendText(baseBall & ",   " & fSize & ",   " & xCoord.ToString(Globalization.CultureInfo.InvariantCulture) & ",   " & yCoord.ToString(Globalization.CultureInfo.InvariantCulture) & ",   " & zCoord.ToString(Globalization.CultureInfo.InvariantCulture) & ",   " & colorBall & ",   -1,   " & fuzz & ",   -1,   -1,   " & texture & ",   0" & Chr(13) & Chr(10))
-                            ' fixedLineWritten is set back to False at each click, so the block above writes its
-                            ' line at most once per click.
+                            ' fixedLineWritten is set back to False at each click, so the block above writes
+                            ' its line at most once per click.
                             fixedLineWritten = True
                         End If
 
